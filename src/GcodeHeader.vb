@@ -86,7 +86,7 @@ Public Class GcodeHeader
                     Case "Side"
                         rpt.AppendLine(startDelim & "Side Length: " & xml.extract(templateTxt, "SideLength") & endDelim)
                         rpt.AppendLine(startDelim & "Side Front Height: " & xml.extract(templateTxt, "SideFrontHeight") & endDelim)
-                        rpt.AppendLine(startDelim & "Side Back Height: " & xml.extract(templateTxt, "BackHeight") & endDelim)
+                        rpt.AppendLine(startDelim & "Side Back Height: " & xml.extract(templateTxt, "SideBackHeight") & endDelim)
                         rpt.AppendLine(startDelim & "Side Thickness: " & xml.extract(templateTxt, "SideThickness") & endDelim)
                     Case "Vertical Table"
 
@@ -106,7 +106,7 @@ Public Class GcodeHeader
                         rpt.AppendLine(startDelim & "Side Thickness: " & xml.extract(templateTxt, "SideThickness") & endDelim)
                     Case "Standard"
                         rpt.AppendLine(startDelim & "Length: " & xml.extract(templateTxt, "Length") & endDelim)
-                        rpt.AppendLine(startDelim & "Height: " & xml.extract(templateTxt, "Width") & endDelim)
+                        rpt.AppendLine(startDelim & "Height: " & xml.extract(templateTxt, "Height") & endDelim)
                         rpt.AppendLine(startDelim & "Thickness: " & xml.extract(templateTxt, "Thickness") & endDelim)
                     Case Else
                 End Select

@@ -478,7 +478,7 @@ Public Class ToolManager
         Dim fm As New fileManager
         mToolInfoAll = fm.fileRead(gPath.Configs() & "\ToolsAll.txt")
         Dim toolInfo As String = xu.extract(mToolInfoAll, makeToolNameTagText(toolID))
-        Return xu.extract(toolInfo, "ToolNumber")
+        Return xu.extract(toolInfo, "ToolNo")
     End Function
     Public Sub setUsingDefault(ByVal valu As String, ByVal toolID As String)
         Dim tID As String = makeToolNameTagText(toolID)
@@ -508,7 +508,7 @@ Public Class ToolManager
         Dim pre As String = mToolInfoAll.Substring(0, startDex)
         Dim post As String = mToolInfoAll.Substring(endDex)
         Dim toolData As String = xu.extract(mToolInfoAll, makeToolNameTagText(mToolID))
-        toolData = xu.replace(toolData, toolNo, "ToolNumber")
+        toolData = xu.replace(toolData, toolNo, "ToolNo")
         mToolInfoAll = pre & toolData & post
         fm.fileWrite(gPath.Configs() & "\ToolsAll.txt", mToolInfoAll)
     End Function

@@ -1434,7 +1434,6 @@ Partial Public Class frmAddPart
         Me.btnPartPhoto.TabIndex = 49
         Me.btnPartPhoto.Text = "Manage Project Photos"
         Me.btnPartPhoto.UseVisualStyleBackColor = True
-        Me.btnPartPhoto.Visible = False
         'lstParts
         Me.lstParts.Font = New System.Drawing.Font("Consolas", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lstParts.FormattingEnabled = True

@@ -8,7 +8,7 @@ Partial Public Class frmAddPart
     ''' name is therefore used once per load, and a later open starts empty unless the caller sets
     ''' it again.
     ''' </summary>
-    Private Sub frmAddPart_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmAddPart_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         pnlEditor.Visible = False
         glbTreeRefresh = False

@@ -222,7 +222,6 @@ Partial Class frmAddProject
         Me.btnProjectPhoto.TabIndex = 48
         Me.btnProjectPhoto.Text = "Manage Project Photos"
         Me.btnProjectPhoto.UseVisualStyleBackColor = True
-        Me.btnProjectPhoto.Visible = False
         '
         'lstProjects
         '
@@ -272,6 +271,7 @@ Partial Class frmAddProject
         Me.btnMakeCopy.TabIndex = 54
         Me.btnMakeCopy.Text = "Copy"
         Me.btnMakeCopy.UseVisualStyleBackColor = True
+        Me.btnMakeCopy.Visible = False
         '
         'btnClose
         '

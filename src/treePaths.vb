@@ -177,6 +177,13 @@ Public Class treePaths
         mToolPathTemplateName = "TOOLPATHTEMPLATENAME"
     End Sub
 
+    ''' <summary>
+    ''' The keys are ready from the start, so a caller may pass one before any getFilePath call.
+    ''' </summary>
+    Public Sub New()
+        init()
+    End Sub
+
     Public Function getFilePath(ByVal cmd As String, Optional ByVal projectName As String = "", Optional ByVal workstation As String = "", Optional ByVal partName As String = "", Optional ByVal toolPathName As String = "") As String
         ' The ESS branch ignores projectName and workstation.
         If glbTier = "ESS" Then
@@ -186,8 +193,7 @@ Public Class treePaths
         ' Spaces are trimmed before the name becomes a folder, so "rough " and "rough" share one
         ' folder.
         toolPathName = toolPathName.Trim(" ")
-        ' An unset String field compares equal to "" in VB, so the keys are filled on the first
-        ' call. Before that, the properties read Nothing.
+        ' The keys are filled in New; this fills them again only when a caller has cleared them.
         If mProject = "" Then init()
         Dim f As New fileManager
         ' This rewrites the global, so later readers see it with the trailing backslash.

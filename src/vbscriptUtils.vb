@@ -19,7 +19,7 @@ Public Class VbScriptUtils
         ' The literal holds three quote characters, and each argument is wrapped in them so paths
         ' with spaces stay one argument.
         Dim QUOTE3 As String = """"""""
-        procStartInfo.FileName = "C:\WINDOWS\system32\wscript.exe"
+        procStartInfo.FileName = configHandler.scriptHost()
         '----------- Construct command line.
         procStartInfo.Arguments = QUOTE3 & gPath.scriptFilePath(scriptname) & QUOTE3 & " " & QUOTE3 & phase & QUOTE3 & _
                                 " " & QUOTE3 & parmsFileName & QUOTE3 & " " & QUOTE3 & gCodeFileName & QUOTE3 & " " & QUOTE3 & controlFileName & QUOTE3

@@ -1,0 +1,154 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Each test starts from the shipped data folder, an empty projects folder and cleared globals.
+''' </summary>
+Public MustInherit Class ProgramTest
+    Implements IDisposable
+
+    Private Shared mDataCopy As String
+    Protected ReadOnly ProjectsFolder As String
+    Friend ReadOnly Forms As My.MyProject.MyForms = My.MyProject.Forms
+
+    Protected Sub New()
+        Dim data As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data")
+        If mDataCopy Is Nothing Then
+            mDataCopy = Path.Combine(Path.GetTempPath(), "ccamData" & Guid.NewGuid.ToString("N"))
+            My.Computer.FileSystem.CopyDirectory(data, mDataCopy)
+        Else
+            Directory.Delete(data, True)
+            My.Computer.FileSystem.CopyDirectory(mDataCopy, data)
+        End If
+        ProjectsFolder = Path.Combine(Path.GetTempPath(), "ccamProjects" & Guid.NewGuid.ToString("N")) & "\"
+        Directory.CreateDirectory(ProjectsFolder)
+        configHandler.saveSetting("ProjectPath", ProjectsFolder)
+        glbTier = "PRO"
+        glbProjectPath = ProjectsFolder
+        glbProjectName = ""
+        glbWorkStationName = ""
+        glbPartName = ""
+        glbToolPathName = ""
+        glbLevelName = ""
+        glbSelectedBlank = ""
+        DEVELOPMENTMODE = False
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            f.Close()
+        Next
+        Directory.Delete(ProjectsFolder, True)
+    End Sub
+
+    Protected Function ReadFile(ByVal ParamArray parts() As String) As String
+        Return File.ReadAllText(Path.Combine(parts))
+    End Function
+End Class
+
+''' <summary>
+''' Answers the modal dialogs that open while an action runs, in order: each step gets the dialog
+''' on top. A message box's text is kept in Messages; a dialog with no step left is closed and
+''' fails the test.
+''' </summary>
+Public Class Dialogs
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly mSteps As New Queue(Of Action(Of Form))
+    Private ReadOnly mBusy As New List(Of Form)
+    Private mUnexpected As String = ""
+    Private WithEvents mTimer As New Timer With {.Interval = 40}
+
+    Public Shared Function Run(ByVal action As Action, ByVal ParamArray steps() As Action(Of Form)) As Dialogs
+        Dim d As New Dialogs
+        For Each s In steps
+            d.mSteps.Enqueue(s)
+        Next
+        d.mTimer.Start()
+        Try
+            action()
+        Finally
+            d.mTimer.Stop()
+        End Try
+        If d.mUnexpected <> "" Then Throw New Xunit.Sdk.XunitException(d.mUnexpected)
+        Assert.Empty(d.mSteps)
+        Return d
+    End Function
+
+    ' The step runs from the message queue rather than inside Tick, because the timer does not
+    ' tick again while its own Tick runs, and a step may open the next dialog.
+    Private Sub mTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mTimer.Tick
+        Dim top As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+        If top Is Nothing OrElse mBusy.Contains(top) Then Exit Sub
+        mBusy.Add(top)
+        top.BeginInvoke(New Action(Sub() answer(top)))
+    End Sub
+
+    Private Sub answer(ByVal top As Form)
+        Try
+            If IsMessageBox(top) Then Messages.Add(MessageText(top))
+            If mSteps.Count > 0 Then
+                mSteps.Dequeue()(top)
+            Else
+                mUnexpected &= "unexpected dialog: " & top.Text & " " & If(IsMessageBox(top), MessageText(top), "") & vbLf
+                If IsMessageBox(top) Then Click(top, top.Controls.OfType(Of Button).First.Text) Else top.Close()
+            End If
+        Catch ex As Exception
+            mUnexpected &= ex.ToString & vbLf
+            top.Close()
+        Finally
+            mBusy.Remove(top)
+        End Try
+    End Sub
+
+    Public Shared Function IsMessageBox(ByVal f As Form) As Boolean
+        Return f.GetType.Name = "MessageBoxForm"
+    End Function
+
+    Private Shared Function MessageText(ByVal f As Form) As String
+        Return CStr(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+    End Function
+
+    ''' <summary>
+    ''' Clicks the dialog's button that shows text.
+    ''' </summary>
+    Public Shared Sub Click(ByVal f As Form, ByVal text As String)
+        Dim b As Button = AllControls(f).OfType(Of Button).First(Function(x) x.Text.Replace("&", "") = text)
+        b.PerformClick()
+    End Sub
+
+    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
+    ''' <summary>
+    ''' A step that types text into the dialog's first text box and clicks OK.
+    ''' </summary>
+    Public Shared Function Enter(ByVal text As String) As Action(Of Form)
+        Return Sub(f)
+                   AllControls(f).OfType(Of TextBox).First.Text = text
+                   Click(f, "OK")
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' A step that clicks the dialog's button that shows text.
+    ''' </summary>
+    Public Shared Function Press(ByVal text As String) As Action(Of Form)
+        Return Sub(f) Click(f, text)
+    End Function
+
+    ''' <summary>
+    ''' A click on a control that has no PerformClick, such as a list or a label.
+    ''' </summary>
+    Public Shared Sub UserClick(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' A step that answers a message box with its OK or Yes button.
+    ''' </summary>
+    Public Shared Function Ok() As Action(Of Form)
+        Return Sub(f) Click(f, If(AllControls(f).OfType(Of Button).Any(Function(b) b.Text.Replace("&", "") = "Yes"), "Yes", "OK"))
+    End Function
+End Class
