@@ -173,7 +173,9 @@ Public Class GcodeHeader
     Public Function cleanReport(ByVal rpt As String, ByVal startDelim As String, ByVal endDelim As String) As String
 
         Dim rpt2 As New Text.StringBuilder()
-        Dim lines() As String = Split(rpt, vbNewLine)
+        ' AppendLine ends a line with Environment.NewLine, which is a bare line feed under Mono, so
+        ' both endings split.
+        Dim lines() As String = Split(rpt.Replace(vbCrLf, vbLf), vbLf)
 
         ' Every non-empty line is cleaned and ends with a line break. Split always returns at
         ' least one element, so the last index below exists even for an empty report.

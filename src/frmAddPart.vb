@@ -109,9 +109,10 @@ Partial Public Class frmAddPart
 
 #Region "VARIABLES"
     ''' <summary>
-    ''' This starts as False, the Boolean default, until the form code sets it.
+    ''' This starts as True, so the side count that InitializeComponent sets, before the tabs exist,
+    ''' loads no image. clearForm clears it.
     ''' </summary>
-    Private firstTime As Boolean
+    Private firstTime As Boolean = True
     ''' <summary>
     ''' With no As clause this field is typed Object. That compiles only under Option Strict Off,
     ''' and member access on it is late-bound, so a wrong member name fails at run time, not at

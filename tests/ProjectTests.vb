@@ -160,3 +160,25 @@ Partial Public Class ProjectTests
         Assert.Equal(other & "\", glbProjectPath)
     End Sub
 End Class
+
+Partial Public Class ProjectTests
+    <Fact>
+    Public Sub RenameOrCopyProjectToATakenNameIsRefused()
+        configHandler.saveSetting("DevelopmentMode", "Yes")
+        Dim d = inProjectManager(Sub(f)
+                                     Dim pm = CType(f, frmAddProject)
+                                     newProject(pm, "Gear", True, False)
+                                     newProject(pm, "Lid", True, False)
+                                     pick(pm, "Gear")
+                                     pm.btnRename.PerformClick()
+                                     pm.btnEdit.PerformClick()
+                                     pm.btnMakeCopy.PerformClick()
+                                     pm.btnClose.PerformClick()
+                                 End Sub, Dialogs.Enter("Lid"), Dialogs.Ok(),
+                                          Dialogs.Enter("Lid"), Dialogs.Ok(), Dialogs.Press("Cancel"))
+        Assert.Equal({"The 'Lid' project already exists" & vbCrLf & vbCrLf & "You must use a different project name.",
+                      "The 'Lid' project already exists." & vbCrLf & vbCrLf & "Enter a new project name."}, d.Messages)
+        Assert.Equal({"Gear", "Lid"}, Directory.GetDirectories(ProjectsFolder).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n))
+        Assert.Contains("<tagProjectName>Gear</tagProjectName>", ReadFile(ProjectsFolder, "Gear", "project.txt"))
+    End Sub
+End Class

@@ -8,22 +8,18 @@ Imports System.Reflection
 Public MustInherit Class ProgramTest
     Implements IDisposable
 
-    Private Shared mDataCopy As String
     Protected ReadOnly ProjectsFolder As String
     Friend ReadOnly Forms As My.MyProject.MyForms = My.MyProject.Forms
 
     Protected Sub New()
         Dim data As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data")
-        If mDataCopy Is Nothing Then
-            mDataCopy = Path.Combine(Path.GetTempPath(), "ccamData" & Guid.NewGuid.ToString("N"))
-            My.Computer.FileSystem.CopyDirectory(data, mDataCopy)
-        Else
-            Directory.Delete(data, True)
-            My.Computer.FileSystem.CopyDirectory(mDataCopy, data)
-        End If
+        Directory.Delete(data, True)
+        My.Computer.FileSystem.CopyDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "pristine"), data)
         ProjectsFolder = Path.Combine(Path.GetTempPath(), "ccamProjects" & Guid.NewGuid.ToString("N")) & "\"
         Directory.CreateDirectory(ProjectsFolder)
         configHandler.saveSetting("ProjectPath", ProjectsFolder)
+        ' The script host is Wine's wscript.exe, through stubs/wscript.
+        Environment.SetEnvironmentVariable("CCAM_SCRIPT_HOST", Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/wscript")))
         glbTier = "PRO"
         glbProjectPath = ProjectsFolder
         glbProjectName = ""
@@ -39,7 +35,29 @@ Public MustInherit Class ProgramTest
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
             f.Close()
         Next
+        ' The next test gets new default instances of every form.
+        For Each p In Forms.GetType.GetProperties().Where(Function(x) GetType(Form).IsAssignableFrom(x.PropertyType))
+            p.SetValue(Forms, Nothing)
+        Next
         Directory.Delete(ProjectsFolder, True)
+    End Sub
+
+    Protected Sub openProject()
+        Dim p As New Project With {.name = "Gear", .verticalVise = True, .threeAxisTable = True, .turningCenter = True}
+        p.saveProject(ProjectsFolder & "Gear")
+        glbProjectName = "Gear"
+        Forms.frmConvCAM.Show()
+    End Sub
+
+    Friend Function inPartManager(ByVal workstation As String, ByVal ParamArray steps() As Action(Of Form)) As Dialogs
+        Dim main = Forms.frmConvCAM
+        If workstation <> "" Then main.trvParts.SelectedNode = main.trvParts.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = workstation)
+        Return Dialogs.Run(Sub() main.btnParts.PerformClick(), steps)
+    End Function
+
+    Friend Shared Sub pick(ByVal pm As frmAddPart, ByVal name As String)
+        pm.lstParts.SelectedItem = pm.lstParts.Items.Cast(Of String).First(Function(i) i.Substring(2) = name)
+        Dialogs.UserClick(pm.lstParts)
     End Sub
 
     Protected Function ReadFile(ByVal ParamArray parts() As String) As String
