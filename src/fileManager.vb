@@ -56,12 +56,7 @@ Public Class fileManager
     ''' </summary>
     Public Function getFolders(ByVal path As String) As String
         If Not Directory.Exists(path) Then Return ""
-        Dim names As New List(Of String)
-        For Each d As String In Directory.GetDirectories(path)
-            names.Add(fileNameOnly(d))
-        Next
-        names.Sort(StringComparer.OrdinalIgnoreCase)
-        Return String.Join("~", names)
+        Return sortedNames(Directory.GetDirectories(path), "~")
     End Function
 
     ''' <summary>
@@ -69,12 +64,13 @@ Public Class fileManager
     ''' </summary>
     Public Function getTextFileList(ByVal path As String) As String
         If Not Directory.Exists(path) Then Return ""
-        Dim names As New List(Of String)
-        For Each f As String In Directory.GetFiles(path)
-            names.Add(fileNameOnly(f))
-        Next
+        Return sortedNames(Directory.GetFiles(path), ",")
+    End Function
+
+    Private Function sortedNames(ByVal paths() As String, ByVal delimiter As String) As String
+        Dim names As List(Of String) = paths.Select(AddressOf fileNameOnly).ToList
         names.Sort(StringComparer.OrdinalIgnoreCase)
-        Return String.Join(",", names)
+        Return String.Join(delimiter, names)
     End Function
 
     ''' <summary>

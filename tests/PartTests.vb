@@ -13,6 +13,7 @@ Public Class PartTests
         openProject()
         Dim listed As New List(Of String)
         Dim asterisk As Boolean
+        Dim drawer As String = ""
         Dim d = inPartManager("Vertical Table",
             Sub(f)
                 Dim pm = CType(f, frmAddPart)
@@ -23,6 +24,7 @@ Public Class PartTests
                 pm.txtFrontLength.Text = "400" : pm.txtFrontHeight.Text = "120" : pm.txtFrontThickness.Text = "15"
                 pm.txtSideLength.Text = "300" : pm.txtSideFrontHeight.Text = "120" : pm.txtSideThickness.Text = "12"
                 pm.btnSavePart.PerformClick()
+                drawer = partFile("Vertical Table", "Drawer")
 
                 pm.btnNew.PerformClick()
                 pm.txtPartname.Text = "Plate"
@@ -44,6 +46,10 @@ Public Class PartTests
 
         Assert.Equal({"  Drawer", "* Plate", "  Plate"}, listed)
         Assert.True(asterisk)
+        Assert.Contains("<PartTypeDescr>Box</PartTypeDescr>", drawer)
+        Assert.Contains("<BackLength>400</BackLength>", drawer)
+        Assert.Contains("<SideBackHeight>120</SideBackHeight>", drawer)
+        Assert.Contains("<WorkStation>Vertical Table</WorkStation>", drawer)
         Assert.Equal({"Are you sure you want to delete this part?"}, d.Messages)
         Assert.False(Directory.Exists(Path.Combine(ProjectsFolder, "Gear", "Vertical Table", "Drawer")))
         Dim plate = partFile("Vertical Table", "Plate")
@@ -51,28 +57,6 @@ Public Class PartTests
         Assert.Contains("<Length>100</Length>", plate)
         Assert.Contains("<Height>50</Height>", plate)
         Assert.Equal({"Plate"}, Forms.frmConvCAM.trvParts.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
-    End Sub
-
-    <Fact>
-    Public Sub BoxPartKeepsEverySide()
-        openProject()
-        inPartManager("Vertical Table",
-            Sub(f)
-                Dim pm = CType(f, frmAddPart)
-                pm.btnNew.PerformClick()
-                pm.txtPartname.Text = "Drawer"
-                pm.tabVStock.SelectedTab = pm.tabBox
-                pm.chkAutoFill.Checked = True
-                pm.txtFrontLength.Text = "400" : pm.txtFrontHeight.Text = "120" : pm.txtFrontThickness.Text = "15"
-                pm.txtSideLength.Text = "300" : pm.txtSideFrontHeight.Text = "120" : pm.txtSideThickness.Text = "12"
-                pm.btnSavePart.PerformClick()
-                pm.btnClose.PerformClick()
-            End Sub)
-        Dim drawer = partFile("Vertical Table", "Drawer")
-        Assert.Contains("<PartTypeDescr>Box</PartTypeDescr>", drawer)
-        Assert.Contains("<BackLength>400</BackLength>", drawer)
-        Assert.Contains("<SideBackHeight>120</SideBackHeight>", drawer)
-        Assert.Contains("<WorkStation>Vertical Table</WorkStation>", drawer)
     End Sub
 
     <Fact>

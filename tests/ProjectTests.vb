@@ -96,16 +96,17 @@ Partial Public Class ProjectTests
 
     <Fact>
     Public Sub CopyButtonHiddenOutsideDevelopmentMode()
-        Dim copyVisible As Boolean = True
+        Dim copyVisible As New List(Of Boolean)
         inProjectManager(Sub(f)
                              Dim pm = CType(f, frmAddProject)
+                             copyVisible.Add(pm.btnMakeCopy.Visible)
                              newProject(pm, "Gear", True, False)
                              pick(pm, "Gear")
                              pm.btnEdit.PerformClick()
-                             copyVisible = pm.btnMakeCopy.Visible
+                             copyVisible.Add(pm.btnMakeCopy.Visible)
                              pm.btnClose.PerformClick()
                          End Sub)
-        Assert.False(copyVisible)
+        Assert.Equal({False, False}, copyVisible)
     End Sub
 
     <Fact>

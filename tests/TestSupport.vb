@@ -20,6 +20,9 @@ Public MustInherit Class ProgramTest
         configHandler.saveSetting("ProjectPath", ProjectsFolder)
         ' The script host is Wine's wscript.exe, through stubs/wscript.
         Environment.SetEnvironmentVariable("CCAM_SCRIPT_HOST", Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/wscript")))
+        ' The shared objects start as they do when the program starts.
+        tp = New treePaths
+        tsm = New ToolManager
         glbTier = "PRO"
         glbProjectPath = ProjectsFolder
         glbProjectName = ""
