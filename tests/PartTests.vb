@@ -99,7 +99,7 @@ Public Class PartTests
                 Dim pm = CType(f, frmAddPart)
                 folder = pm.lblPartsFolderPath.Text
                 pm.btnNew.PerformClick()
-                panels = pm.pnlPartFolder.Visible And pm.pnlWorkStations.Visible
+                panels = pm.pnlPartFolder.Visible And pm.pnlWorkStations.Visible And InsideWindow(pm.pnlPartFolder)
                 pm.txtPartname.Text = "Bracket"
                 pm.radVert.Checked = True
                 pm.txtVertLength.Text = "80" : pm.txtVertWidth.Text = "40" : pm.txtVertThickness.Text = "6"

@@ -45,14 +45,17 @@ Public Class PhotoTests
                           listed.Add(pv.lstPhotos.Text & ":" & (pv.picPhoto.Image IsNot Nothing))
                           pv.btnClose.PerformClick()
                       End Sub)
+        Dim reachable As Boolean = True
         For Each ws In {"Vertical Table", "Turning Center"}
             inPartManager(ws, Sub(f)
+                                  reachable = reachable And InsideWindow(CType(f, frmAddPart).btnPartPhoto)
                                   CType(f, frmAddPart).btnPartPhoto.PerformClick()
                                   CType(f, frmAddPart).btnClose.PerformClick()
                               End Sub, listPhotos(listed))
         Next
         projectPhotos(listPhotos(listed))
 
+        Assert.True(reachable)
         Assert.Equal({"chuck.png:True", "spindle view.png", "chuck.png", "chuck.png,spindle view.png"}, listed)
         Assert.Equal("<CHUCK.PNG>T</CHUCK.PNG>" & vbLf & "<SPINDLEVIEW.PNG>V</SPINDLEVIEW.PNG>" & vbLf,
                      ReadFile(ProjectsFolder, "Gear", "Photos", "index.txt").Replace(vbCrLf, vbLf))

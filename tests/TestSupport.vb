@@ -63,6 +63,14 @@ Public MustInherit Class ProgramTest
         Dialogs.UserClick(pm.lstParts)
     End Sub
 
+    ''' <summary>
+    ''' True when the control lies inside its window's client area, where the mouse can reach it.
+    ''' </summary>
+    Friend Shared Function InsideWindow(ByVal c As Control) As Boolean
+        Dim f As Form = c.FindForm
+        Return f.ClientRectangle.Contains(f.RectangleToClient(c.RectangleToScreen(c.ClientRectangle)))
+    End Function
+
     Protected Function ReadFile(ByVal ParamArray parts() As String) As String
         Return File.ReadAllText(Path.Combine(parts))
     End Function
