@@ -165,12 +165,13 @@ Public Class ToolManager
             If tp(ndx) <> "" Then
                 If tp(ndx).IndexOf(checkStarred) < 0 Then
                     Dim found As Boolean = False
-                    ' Tools not yet placed take the lowest free station. When all 20 are taken the
-                    ' tool is left out and the result becomes UNASSIGNED, which makes init show
+                    ' Tools not yet placed take the lowest free station, and their number becomes
+                    ' that station, starred as a moved tool is: "02|02*|DR5". When all 20 are taken
+                    ' the tool is left out and the result becomes UNASSIGNED, which makes init show
                     ' the dialog even when openForm is False.
                     For ndx1 As Integer = 0 To mMaxToolStations - 1 Step 1
                         If ToolLines(ndx1).IndexOf("|") < 0 Then 'no tool has been assigned
-                            ToolLines(ndx1) += "|" & makeToolDescription(tp(ndx))
+                            ToolLines(ndx1) += "|" & ToolLines(ndx1) & "*|" & tp(ndx).Split(":")(0)
                             found = True
                             Exit For 'if this toolline is empty then put this tool here 
                         End If

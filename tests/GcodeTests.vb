@@ -99,12 +99,12 @@ Public Class GcodeTests
     Public Sub EmptyValueShowsTheScriptMessage()
         openPart("Vertical Table", "<PartName>Plate</PartName><PartTypeDescr>Standard</PartTypeDescr><Length>100</Length><WorkStation>Vertical Table</WorkStation>")
         selectNode("Vertical Table", "Plate")
-        addToolPath("rough", "EM6", "", "300", "1200")
+        addToolPath("rough", "", "", "300", "1200")
         selectNode("Vertical Table", "Plate")
 
         Dim messages As New List(Of String)
         Dialogs.Run(Sub() Forms.frmConvCAM.btnGenerate.PerformClick(), Dialogs.Ok()).Messages.ForEach(Sub(m) messages.Add(m))
-        Assert.Equal({"The toolpath 'rough' has no value for Depth."}, messages)
+        Assert.Equal({"The toolpath 'rough' has no value for Tool."}, messages)
         Assert.DoesNotContain("G01", Forms.frmConvCAM.txtGcode.Text)
     End Sub
 End Class

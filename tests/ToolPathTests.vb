@@ -122,11 +122,11 @@ Public Class ToolPathTests
         plateWithToolPaths("EM6", "FM50", "DR5")
         Dim report = tsm.init("a__Face Pass~b__Face Pass~c__Face Pass")
 
-        Assert.StartsWith("01|01|EM6~02|01|DR5~03|03|FM50~04~05~", tsm.finalToolTable)
+        Assert.StartsWith("01|01|EM6~02|02*|DR5~03|03|FM50~04~05~", tsm.finalToolTable)
         Assert.Contains("<ToolNo>01</ToolNo>", ccamData("a"))
         Assert.Contains("<ToolNo>03</ToolNo>", ccamData("b"))
         Assert.Contains("<ToolNo>02</ToolNo>", ccamData("c"))
-        Assert.Equal("------ ATC Tool Names ------" & vbLf & "T1  EM6" & vbLf & "T1  DR5" & vbLf & "T3  FM50" & vbLf, report.Replace(vbCrLf, vbLf))
+        Assert.Equal("------ ATC Tool Names ------" & vbLf & "T1  EM6" & vbLf & "T2*  DR5" & vbLf & "T3  FM50" & vbLf, report.Replace(vbCrLf, vbLf))
     End Sub
 
     <Fact>
@@ -139,9 +139,9 @@ Public Class ToolPathTests
                                                       shown = CType(f, frmToolPathNumbers).lstStations.Items(19)
                                                       Dialogs.Click(f, "OK")
                                                   End Sub)
-        Assert.Equal("20        01         X20", shown)
+        Assert.Equal("20        20*        X20", shown)
         Assert.DoesNotContain("X21", report)
-        Assert.Contains("------ MTC Tool Names ------" & vbLf & "T1  X13", report.Replace(vbCrLf, vbLf))
+        Assert.Contains("------ MTC Tool Names ------" & vbLf & "T13* X13", report.Replace(vbCrLf, vbLf))
     End Sub
 
     <Fact>

@@ -17,13 +17,14 @@ Else
 End If
 
 Sub writeGcode()
-    Dim toolNo, depth, feed, speed, code, stock
+    Dim tool, toolNo, depth, feed, speed, code, stock
+    tool = needValue("Tool")
     toolNo = needValue("ToolNo")
     depth = needValue("Depth")
     feed = needValue("FeedRate")
     speed = needValue("SpindleSpeed")
 
-    code = "(" & getValue("NAME") & ": Face Pass, tool " & getValue("Tool") & ")" & vbCrLf
+    code = "(" & getValue("NAME") & ": Face Pass, tool " & tool & ")" & vbCrLf
     If getValue("WorkStation") = "Turning Center" Then
         ' Across the face from outside the blank's diameter to the centre.
         stock = getValue("Diameter")
