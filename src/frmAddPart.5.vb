@@ -96,7 +96,7 @@ Partial Public Class frmAddPart
                         report.AppendLine()
                         report.AppendLine(getLine(partFile, "Side Length", "SideLength", tabLength))
                         report.AppendLine(getLine(partFile, "Side Front Height", "SideFrontHeight", tabLength))
-                        report.AppendLine(getLine(partFile, "Side Back Thickness", "SideBackHeight", tabLength))
+                        report.AppendLine(getLine(partFile, "Side Back Height", "SideBackHeight", tabLength))
                         report.AppendLine(getLine(partFile, "Side Thickness", "SideThickness", tabLength))
                     Case "Standard"
 
@@ -116,7 +116,7 @@ Partial Public Class frmAddPart
                     Case "Side"
                         report.AppendLine(getLine(partFile, "Side Length", "SideLength", tabLength))
                         report.AppendLine(getLine(partFile, "Side Front Height", "SideFrontHeight", tabLength))
-                        report.AppendLine(getLine(partFile, "Side Back Thickness", "SideBackHeight", tabLength))
+                        report.AppendLine(getLine(partFile, "Side Back Height", "SideBackHeight", tabLength))
                         report.AppendLine(getLine(partFile, "Side Thickness", "SideThickness", tabLength))
                     Case "Standard"
                         report.AppendLine(getLine(partFile, "Length", "Length", tabLength))
@@ -259,7 +259,7 @@ Partial Public Class frmAddPart
 
         Dim file As New fileManager
         Dim partFile As String
-        Dim path As String = gPath.addSlash(glbProjectPath) & glbProjectName & "\" & glbWorkStationName & "\" & txtPartname.Text & "\"
+        Dim path As String = getWorkstationFolder() & txtPartname.Text & "\"
 
         If mEditMode = "new" Then
             If file.dirPresent(path) Then
@@ -478,7 +478,7 @@ Partial Public Class frmAddPart
 #End Region
 
 #Region "Save Functions"
-    Private Sub btnSave_Click(sender As Object, e As EventArgs)
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSavePart.Click
 
         cleanUpPartName()
 

@@ -308,6 +308,7 @@ Partial Public Class frmAddPart
         clearForm()
         glbPartName = ""
         glbToolPathName = ""
+        glbTreeRefresh = True
 
         populateList()
     End Sub
@@ -474,7 +475,7 @@ Partial Public Class frmAddPart
 
     End Sub
 
-    Private Sub btnSavePart_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSavePart.Click
+    Private Sub btnSavePart_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         'If savePart() = False then Exit and stay on this screen to edit it
         If savePart() = False Then Exit Sub
 

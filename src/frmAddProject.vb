@@ -102,6 +102,7 @@ Public Class frmAddProject
         glbWorkStationName = ""
         glbPartName = ""
         glbToolPathName = ""
+        glbTreeRefresh = True
         populateList()
 
     End Sub
@@ -135,7 +136,7 @@ Public Class frmAddProject
         Dim fM As New fileManager
         Dim msg As String
         If fM.dirPresent(projPath) Then
-            msg = "The '" & glbLevelName & "' project already exists"
+            msg = "The '" & fM.fileNameOnly(projPath) & "' project already exists"
             msg &= vbCrLf & vbCrLf & "You must use a different project name."
             MsgBox(msg)
             Return True

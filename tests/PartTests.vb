@@ -13,7 +13,7 @@ Public Class PartTests
         openProject()
         Dim listed As New List(Of String)
         Dim asterisk As Boolean
-        Dim drawer As String = ""
+        Dim drawer As String = "", report As String = ""
         Dim d = inPartManager("Vertical Table",
             Sub(f)
                 Dim pm = CType(f, frmAddPart)
@@ -25,6 +25,7 @@ Public Class PartTests
                 pm.txtSideLength.Text = "300" : pm.txtSideFrontHeight.Text = "120" : pm.txtSideThickness.Text = "12"
                 pm.btnSavePart.PerformClick()
                 drawer = partFile("Vertical Table", "Drawer")
+                report = pm.lblBlankDISP.Text
 
                 pm.btnNew.PerformClick()
                 pm.txtPartname.Text = "Plate"
@@ -50,6 +51,7 @@ Public Class PartTests
         Assert.Contains("<BackLength>400</BackLength>", drawer)
         Assert.Contains("<SideBackHeight>120</SideBackHeight>", drawer)
         Assert.Contains("<WorkStation>Vertical Table</WorkStation>", drawer)
+        Assert.Contains("  Side Back Height:     120", report)
         Assert.Equal({"Are you sure you want to delete this part?"}, d.Messages)
         Assert.False(Directory.Exists(Path.Combine(ProjectsFolder, "Gear", "Vertical Table", "Drawer")))
         Dim plate = partFile("Vertical Table", "Plate")
@@ -143,7 +145,7 @@ Public Class PartTests
     End Sub
 
     <Fact>
-    Public Sub RenameOrCopyToATakenNameIsRefused()
+    Public Sub PartWithoutNameOrWithATakenNameIsRefused()
         openProject()
         Directory.CreateDirectory(ProjectsFolder & "Gear\Vertical Table\Base")
         File.WriteAllText(ProjectsFolder & "Gear\Vertical Table\Base\part.txt", "<PartName>Base</PartName>")
@@ -151,18 +153,48 @@ Public Class PartTests
             Sub(f)
                 Dim pm = CType(f, frmAddPart)
                 pm.btnNew.PerformClick()
-                pm.txtPartname.Text = "Lid"
+                pm.txtPartname.Text = "#!"
                 pm.btnSavePart.PerformClick()
-                pick(pm, "Lid")
+                pm.txtPartname.Text = "Lid #1"
+                pm.btnSavePart.PerformClick()
+                pick(pm, "Lid 1")
                 pm.btnSaveAs.PerformClick()
                 pm.btnCopyPart.PerformClick()
                 pm.btnClose.PerformClick()
-            End Sub, Dialogs.Enter("Base"), Dialogs.Ok(), Dialogs.Press("Cancel"),
+            End Sub, Dialogs.Ok(), Dialogs.Enter("Base"), Dialogs.Ok(), Dialogs.Press("Cancel"),
                      Dialogs.Enter("Base"), Dialogs.Ok(), Dialogs.Press("Cancel"))
 
-        Assert.Equal({"The 'Base' part already exists." & vbCrLf & vbCrLf & "Enter a new part name.",
+        Assert.Equal({"You must enter a valid part name.",
+                      "The 'Base' part already exists." & vbCrLf & vbCrLf & "Enter a new part name.",
                       "The 'Base' part already exists." & vbCrLf & vbCrLf & "Enter a new part name."}, d.Messages)
         Assert.Equal("<PartName>Base</PartName>", ReadFile(ProjectsFolder, "Gear", "Vertical Table", "Base", "part.txt"))
-        Assert.True(File.Exists(ProjectsFolder & "Gear\Vertical Table\Lid\part.txt"))
+        Assert.True(File.Exists(ProjectsFolder & "Gear\Vertical Table\Lid 1\part.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub EssTakenPartNameIsRefusedAndANewFolderIsShown()
+        Dim first As String = ProjectsFolder & "first\", other As String = ProjectsFolder & "other\"
+        Directory.CreateDirectory(first & "Bracket")
+        File.WriteAllText(first & "Bracket\part.txt", "<PartName>Bracket</PartName>")
+        Directory.CreateDirectory(other & "Arm")
+        File.WriteAllText(other & "Arm\part.txt", "<PartName>Arm</PartName>")
+        configHandler.saveSetting("Tier", "ESS")
+        configHandler.saveSetting("ProjectPath", first)
+        Forms.frmConvCAM.Show()
+        Dim d = inPartManager("",
+            Sub(f)
+                Dim pm = CType(f, frmAddPart)
+                pm.btnNew.PerformClick()
+                pm.txtPartname.Text = "Bracket"
+                pm.btnSavePart.PerformClick()
+                pm.btnCancel.PerformClick()
+                Dialogs.UserClick(pm.lblPartsFolder)
+                pm.btnClose.PerformClick()
+            End Sub, Dialogs.Ok(), Dialogs.Enter(other))
+
+        Assert.Equal({"The 'Bracket' part already exists and cannot be overwritten." & vbCrLf & vbCrLf & "Enter a new part name."}, d.Messages)
+        Assert.Equal("<PartName>Bracket</PartName>", ReadFile(first, "Bracket", "part.txt"))
+        Assert.Equal("Parts Folder: " & other, Forms.frmConvCAM.lblProject.Text)
+        Assert.Equal({"Arm"}, Forms.frmConvCAM.trvParts.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
     End Sub
 End Class

@@ -144,10 +144,10 @@ Partial Public Class ProjectTests
     Public Sub ChangeProjectsFolderIsKept()
         Dim other As String = ProjectsFolder & "other"
         Directory.CreateDirectory(Path.Combine(other, "Lathe Job"))
+        openProject()
         Dim listed As New List(Of String)
         inProjectManager(Sub(f)
                              Dim pm = CType(f, frmAddProject)
-                             newProject(pm, "Gear", True, False)
                              Dialogs.UserClick(pm.lblProjFolder)
                              Dialogs.UserClick(pm.lblProjFolder)
                              listed.AddRange(pm.lstProjects.Items.Cast(Of String))
@@ -155,6 +155,8 @@ Partial Public Class ProjectTests
                          End Sub, Dialogs.Press("Cancel"), Dialogs.Enter(other))
 
         Assert.Equal({"Lathe Job"}, listed)
+        Assert.Equal("Project: ", Forms.frmConvCAM.lblProject.Text)
+        Assert.Empty(Forms.frmConvCAM.trvParts.Nodes)
         Forms.frmConvCAM.Close()
         glbProjectPath = ""
         Forms.frmConvCAM.Show()
@@ -164,20 +166,23 @@ End Class
 
 Partial Public Class ProjectTests
     <Fact>
-    Public Sub RenameOrCopyProjectToATakenNameIsRefused()
+    Public Sub TakenProjectNameIsRefused()
         configHandler.saveSetting("DevelopmentMode", "Yes")
         Dim d = inProjectManager(Sub(f)
                                      Dim pm = CType(f, frmAddProject)
                                      newProject(pm, "Gear", True, False)
                                      newProject(pm, "Lid", True, False)
+                                     newProject(pm, "Lid", True, False)
+                                     pm.btnCancel.PerformClick()
                                      pick(pm, "Gear")
                                      pm.btnRename.PerformClick()
                                      pm.btnEdit.PerformClick()
                                      pm.btnMakeCopy.PerformClick()
                                      pm.btnClose.PerformClick()
-                                 End Sub, Dialogs.Enter("Lid"), Dialogs.Ok(),
+                                 End Sub, Dialogs.Ok(), Dialogs.Enter("Lid"), Dialogs.Ok(),
                                           Dialogs.Enter("Lid"), Dialogs.Ok(), Dialogs.Press("Cancel"))
         Assert.Equal({"The 'Lid' project already exists" & vbCrLf & vbCrLf & "You must use a different project name.",
+                      "The 'Lid' project already exists" & vbCrLf & vbCrLf & "You must use a different project name.",
                       "The 'Lid' project already exists." & vbCrLf & vbCrLf & "Enter a new project name."}, d.Messages)
         Assert.Equal({"Gear", "Lid"}, Directory.GetDirectories(ProjectsFolder).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n))
         Assert.Contains("<tagProjectName>Gear</tagProjectName>", ReadFile(ProjectsFolder, "Gear", "project.txt"))
