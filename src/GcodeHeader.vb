@@ -17,9 +17,8 @@ Public Class GcodeHeader
         rptLines(3) = makeReportSubTitle("Toolpath Sequence", "", "") & vbNewLine & _
                 frmConvCAM.makeToolPathSequence(sequence)
 
-        ' Join without a delimiter uses a single space, so every part after the first starts with
-        ' a space.
-        Return Join(rptLines)
+        ' The parts are joined as they are; each already ends with a line break.
+        Return Join(rptLines, "")
 
     End Function
 
@@ -126,7 +125,8 @@ Public Class GcodeHeader
 
         If s.Length < (maxLen + 3) Then Return startDelim & s & endDelim & vbNewLine
 
-        Dim sT() As String = s.Split(CType(" ", Char))
+        ' Trailing spaces are dropped so that the last item is the last word.
+        Dim sT() As String = s.TrimEnd(CType(" ", Char)).Split(CType(" ", Char))
         Dim st2 As String = ""
         Dim rpt As New Text.StringBuilder
         Dim splitSinceLast As Boolean = False

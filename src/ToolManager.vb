@@ -211,7 +211,7 @@ Public Class ToolManager
             tNo = "" 'clear it so later doesn't get confused
             tValue = xu.extract(tpData, "Tool" & twoDigits(ndx))
             If tValue <> "" Then
-                tNo = getLastAssigment(tValue)
+                tNo = getLastAssigment(tValue, "")
                 If tNo = "" Then
                     tNo = getToolNo(tValue, "ToolNo" & twoDigits(ndx), tpData)
                 End If
@@ -349,13 +349,14 @@ Public Class ToolManager
         End If
     End Function
     ''' <summary>
-    ''' s must contain a space. With none, IndexOf gives -1 and Substring throws.
+    ''' An s without a space, such as a bare tool ID, is returned as it is.
     ''' </summary>
     Private Function swapToolParms(ByVal s As String) As String
         'input (in order of occurance) id, toolno
         'output (same items in reverse order)
         Dim di As Integer = s.Trim(" ").IndexOf(" ")
-        Return s.Substring(di).Trim(" ") & " " & s.Substring(1, di).Trim(" ")
+        If di < 0 Then Return s
+        Return s.Substring(di).Trim(" ") & " " & s.Substring(0, di).Trim(" ")
     End Function
     Public Sub updateCCAMdata()        'get ccamData that contains only toolpathname and toolNumber
         Dim td As String = ""
@@ -413,8 +414,8 @@ Public Class ToolManager
             End If
         Next
         ' Everything from <VARIABLES> onward is replaced by the rebuilt block, so any text after
-        ' </VARIABLES> is dropped. A file without <VARIABLES> gives di = -1, and Substring then
-        ' throws.
+        ' </VARIABLES> is dropped. A file without <VARIABLES> names no tool and is kept as it is.
+        If di < 0 Then Return ccamData
         Return ccamData.Substring(0, di) & xu.add(varData, "VARIABLES")
     End Function
     Private Function getMfgId(ByVal toolInfo As String) As String
@@ -444,10 +445,10 @@ Public Class ToolManager
     Private Function lastAssignmentPath() As String
         Return gPath.Configs() & "\lastAssignments.txt"
     End Function
-    Public Function getLastAssigment(ByVal toolID) As String
+    Public Function getLastAssigment(ByVal toolID, Optional ByVal notAssigned = "01") As String
         Dim xu As New myXmlUtils
         Dim tNo As String = xu.extract(mLastAssigned, makeToolNameTagText(toolID))
-        If tNo = "" Then tNo = "01"
+        If tNo = "" Then tNo = notAssigned
         Return tNo
     End Function
     Public Sub setLastAssignment(ByVal valu As String, ByVal toolID As String, Optional ByVal saveFile As Boolean = True)
@@ -525,7 +526,7 @@ Public Class ToolManager
                 Return fitString(toolID, 6, "left", False) & typ & " " & dia & " Diameter"
             Case "Parse ID"
                 Dim sDex As Integer = toolID.IndexOf(" ")
-                If sDex = 0 Then
+                If sDex <= 0 Then
                     Return toolID
                 Else
                     Return toolID.Substring(0, sDex)

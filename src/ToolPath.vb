@@ -74,11 +74,11 @@ Public Class ToolPath
         mTemplateName = xu.extract(s, "TEMPLATE")
         Dim vars As String = xu.extract(s, "VARIABLES")
         ' TEMPLATE is read first, so the template named in the file decides which variables load.
-        ' Unlike init, Add here throws on a repeated name.
+        ' A repeated name is loaded once, as in init.
         Dim vnames() As String = getVarNames.Split("~")
         mVars.Clear()
         For ndx As Integer = 0 To vnames.Length - 1
-            mVars.Add(vnames(ndx), xu.extract(vars, vnames(ndx)))
+            mVars(vnames(ndx)) = xu.extract(vars, vnames(ndx))
         Next
     End Sub
     Public Sub saveToolPathFile(ByVal tPath As String)

@@ -106,9 +106,10 @@ Public Class frmAddBlank
 
         ' A dash is not empty, so the placeholders written by makeDBline pass and only a shown
         ' field left blank fails. With no type selected, makeDBline returns "", which splits into
-        ' one empty element and so also fails. Nothing here checks that a value is numeric.
+        ' one empty element and so also fails, as does a line that a typed comma gave more than 11
+        ' fields. Nothing here checks that a value is numeric.
         For i As Integer = 0 To sDB.Count - 1
-            If sDB(i) = "" Then
+            If sDB(i) = "" Or sDB.Count <> 11 Then
                 MsgBox("You must complete ALL the inputs to proceed.")
                 Return False
             End If
@@ -319,8 +320,8 @@ Public Class frmAddBlank
             End If
         End If
 
-        ' Text is written as typed, so a comma inside a name or size adds a field and moves every
-        ' later value when the line is split again.
+        ' Text is written as typed, so a comma inside a name or size adds a field; blankCheck
+        ' refuses such a line.
         Return sB.ToString
 
     End Function
@@ -369,7 +370,7 @@ Public Class frmAddBlank
                 txtTaperStartDia.Text = Blank(8)
                 txtTaperEndPos.Text = Blank(9)
                 txtTaperEndDia.Text = Blank(10)
-                If txtTaperStartPos.Text <> "" Then chkTaper.Checked = True
+                If txtTaperStartPos.Text <> "-" Then chkTaper.Checked = True
 
             Case Is = "ROU"
                 txtName.Text = Blank(0)
@@ -385,7 +386,7 @@ Public Class frmAddBlank
                 txtTaperStartDia.Text = Blank(8)
                 txtTaperEndPos.Text = Blank(9)
                 txtTaperEndDia.Text = Blank(10)
-                If txtTaperStartPos.Text <> "" Then chkTaper.Checked = True
+                If txtTaperStartPos.Text <> "-" Then chkTaper.Checked = True
 
             Case Is = "STD"
                 txtName.Text = Blank(0)

@@ -144,7 +144,7 @@ Partial Public Class frmAddPart
         xml.AppendLine(xu.add(txtSpindleParkX.Text, "SpindleParkX"))
         xml.AppendLine(xu.add(txtSpindleParkY.Text, "SpindleParkY"))
 
-        Dim firstCheck As Boolean = False
+        Dim firstCheck As Boolean = chkAutoFill.Checked
         Dim template As String
 
         Select Case glbWorkStationName

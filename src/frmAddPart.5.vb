@@ -188,9 +188,10 @@ Partial Public Class frmAddPart
     Private Function isPartComplete(ByVal partName As String) As Boolean
 
         Dim file As New fileManager
-        ' A part file whose first character is "*" counts as incomplete.
+        ' A part file whose first character is "*" counts as incomplete, and so does an empty or
+        ' missing one.
         Dim tmp = file.fileRead(tp.getFilePath("PARTFILE", glbProjectName, glbWorkStationName, partName, ""))
-        If tmp.Substring(0, 1) = "*" Then
+        If tmp = "" OrElse tmp.Substring(0, 1) = "*" Then
             Return False
         Else
             Return True
@@ -383,7 +384,7 @@ Partial Public Class frmAddPart
             Exit Sub
         End If
 
-        ' Any error during delete is caught here and no message is shown.
+        ' An error during delete is shown, and the part stays selected.
         Try
 
             Dim path As String = tp.getFilePath(tp.part, glbProjectName, glbWorkStationName, lblPartName.Text, "")
@@ -400,7 +401,7 @@ Partial Public Class frmAddPart
             clearDescription()
             clearForm()
         Catch ex As Exception
-
+            VB.MsgBox("The part could not be deleted." & vbCrLf & vbCrLf & ex.Message)
         End Try
 
     End Sub
@@ -622,10 +623,11 @@ Partial Public Class frmAddPart
 
         setTabsForBlanks(stuff(1))
 
-        ' A BXS record always fills the VBS side fields, whatever the workstation. Every other
-        ' type takes its alias from getWsAlias.
+        ' A BXS record on the vertical table fills the VBS side fields without asking for a panel.
+        ' Every other record takes its alias from getWsAlias, so on the horizontal table a BXS
+        ' record goes to the side tab that setTabsForBlanks selected.
         Dim alias_wsName As String = "VBS"
-        If stuff(1) <> "BXS" Then
+        If stuff(1) <> "BXS" Or glbWorkStationName <> "Vertical Table" Then
             alias_wsName = getWsAlias(False)
         End If
         Select Case alias_wsName

@@ -242,9 +242,9 @@ Partial Public Class frmAddPart
 
         ' Split uses a literal comma, so it must stay the same as delimiter above. An empty
         ' wsAlias leaves fullBlank as "", which splits into one empty chunk and also ends here
-        ' with the fill-in message.
+        ' with the fill-in message, as does a comma typed into a size, which adds a field.
         For i As Integer = 0 To chunks.Count - 1 Step 1
-            If chunks(i) = "" Then
+            If chunks(i) = "" Or chunks.Count <> 11 Then
                 MsgBox("You must correctly fill-in all the inputs.")
                 Exit Sub
             End If

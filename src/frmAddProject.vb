@@ -232,7 +232,8 @@ Public Class frmAddProject
             clearProjectInfo()
             glbTreeRefresh = True
 
-        Catch
+        Catch ex As Exception
+            MsgBox("The project could not be deleted." & vbCrLf & vbCrLf & ex.Message)
         End Try
     End Sub
 
@@ -262,7 +263,7 @@ Public Class frmAddProject
         If glbLevelName = "" Then Exit Sub
 
         fM = New fileManager
-        If projectPresent(makeProjectPath(glbLevelName)) Then Exit Sub ' dir already exists
+        If projectPresent(makeProjectPath(fileNameFormat(glbLevelName))) Then Exit Sub ' dir already exists
 
         ' This must run before renameFolder, since the new folder name is read back from
         ' lblProjectNameDisp.
@@ -336,6 +337,7 @@ Public Class frmAddProject
 
     Private Sub lstProjects_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstProjects.Click
         loadProject(lstProjects.Text)
+        enableWorkstations()
     End Sub
 
     Private Sub syncNames()

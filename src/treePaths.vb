@@ -431,6 +431,12 @@ Public Class treePaths
 
             Case "PART"
                 s = addSlash(glbProjectPath) & partName & "\"
+
+            ' Unlike PART, this returns the same folder without creating it.
+            Case "PARTDIRONLY"
+                s = addSlash(glbProjectPath) & partName & "\"
+                Return s
+
             Case "PARTFILE"
                 f.makeDirectory(addSlash(glbProjectPath) & partName & "\")
                 s = addSlash(glbProjectPath) & partName & "\part.txt"
@@ -504,8 +510,7 @@ Public Class treePaths
 
         End Select
 
-        ' PARTDIRONLY and any other command without a case here return the top-level folder after
-        ' it is created.
+        ' Any other command without a case here returns the top-level folder after it is created.
         f.makeDirectory(s)
         Return s
     End Function

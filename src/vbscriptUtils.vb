@@ -28,20 +28,21 @@ Public Class VbScriptUtils
         procStartInfo.RedirectStandardOutput = True
         procStartInfo.RedirectStandardError = True
 
-        ' Any start or kill failure is swallowed, so the message file is still checked.
+        ' A start or kill failure is shown, and the message file is still checked.
         Try
             '------------ Execute script and get response in the output file.
-            Dim proc As Process = New Process
-            proc.StartInfo = procStartInfo
-            proc.Start()
-            '------------ Kill the process if it runs longer than 5000 ms.
-            If Not proc.WaitForExit(5000) Then ' if the process is longer than x ms, here in ms to allow debugging or repair of a bad script
-                MsgBox("This script was aborted.")
-                proc.Kill()
-            End If
+            Using proc As Process = New Process
+                proc.StartInfo = procStartInfo
+                proc.Start()
+                '------------ Kill the process if it runs longer than 5000 ms.
+                If Not proc.WaitForExit(5000) Then ' if the process is longer than x ms, here in ms to allow debugging or repair of a bad script
+                    MsgBox("This script was aborted.")
+                    proc.Kill()
+                End If
+            End Using
 
-        Catch
-            'do nothing'
+        Catch ex As Exception
+            MsgBox("The script could not be run." & vbCrLf & vbCrLf & ex.Message)
         End Try
 
         '------------ Display the script's message file if present.

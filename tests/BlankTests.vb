@@ -21,12 +21,15 @@ Public Class BlankTests
     Public Sub AddAndEditBlanks()
         Forms.frmConvCAM.Show()
         Dim listed As New List(Of String)
+        Dim hexTapered As Boolean = True
         Dialogs.Run(Sub() Forms.frmConvCAM.btnBlanks.PerformClick(),
             Sub(f)
                 Dim db = CType(f, frmBlankDataBase)
                 db.btnAdd.PerformClick()
                 db.btnAdd.PerformClick()
                 db.lstBlanks.SelectedIndex = 0
+                db.btnEdit.PerformClick()
+                db.lstBlanks.SelectedIndex = 5
                 db.btnEdit.PerformClick()
                 listed.AddRange(db.lstBlanks.Items.Cast(Of String))
                 db.btnClose.PerformClick()
@@ -48,6 +51,11 @@ Public Class BlankTests
                 Dim ab = CType(f, frmAddBlank)
                 ab.txtWidth.Text = "55"
                 ab.btnOK.PerformClick()
+            End Sub,
+            Sub(f)
+                Dim ab = CType(f, frmAddBlank)
+                hexTapered = ab.chkTaper.Checked
+                ab.btnOK.PerformClick()
             End Sub)
 
         Dim expected = {"Plate 100x50,STD,100,55,10,-,-,-,-,-,-",
@@ -57,12 +65,14 @@ Public Class BlankTests
         Assert.Equal(8, listed.Count)
         Assert.Equal(expected(0), listed(0))
         Assert.Equal(expected(2), listed(7))
+        Assert.Equal("Hex 30,MLT,100,30,30,6,-,-,-,-,-", listed(5))
+        Assert.False(hexTapered)
     End Sub
 
     <Fact>
     Public Sub ReadBlankIntoTurningAndBoxParts()
         openProject()
-        Dim round As String = "", side As String = "", offered As String = ""
+        Dim round As String = "", side As String = "", offered As String = "", horizontalSide As String = ""
         inPartManager("Turning Center",
             Sub(f)
                 Dim pm = CType(f, frmAddPart)
@@ -87,9 +97,19 @@ Public Class BlankTests
                 chooseBlank("Drawer Side")(f)
             End Sub)
 
+        inPartManager("Horizontal Table",
+            Sub(f)
+                Dim pm = CType(f, frmAddPart)
+                pm.btnNew.PerformClick()
+                pm.btnReadBlank.PerformClick()
+                horizontalSide = String.Join(" ", pm.tabHoriz.SelectedTab.Text, pm.txtHsideLength.Text, pm.txtHFrontHeight.Text, pm.txtHsideThickness.Text, pm.txtHBackHeight.Text)
+                pm.btnClose.PerformClick()
+            End Sub, chooseBlank("Drawer Side"))
+
         Assert.Equal("Round 120 50 True 10 50 110 30", round)
         Assert.Equal("STD;BXS", offered)
         Assert.Equal("Box 400 120 15 100", side)
+        Assert.Equal("Box Side 400 120 15 100", horizontalSide)
     End Sub
 
     <Fact>
@@ -117,20 +137,24 @@ Public Class BlankTests
                 ab.txtName.Text = "Strip" : ab.radSTD.Checked = True
                 ab.txtLength.Text = "300" : ab.txtThickness.Text = "3"
                 ab.btnOK.PerformClick()
+                ab.txtWidth.Text = "4,5"
+                ab.btnOK.PerformClick()
                 ab.Close()
                 Forms.frmBlankDataBase.Close()
-            End Sub, Dialogs.Ok())
+            End Sub, Dialogs.Ok(), Dialogs.Ok())
         Dim d2 = inPartManager("Horizontal Table",
             Sub(f)
                 Dim pm = CType(f, frmAddPart)
                 pm.btnNew.PerformClick()
                 pm.txtHorzLength.Text = "90" : pm.txtHorzThickness.Text = "8"
                 pm.btnSaveBlank.PerformClick()
+                pm.txtHorzWidth.Text = "4,5"
+                pm.btnSaveBlank.PerformClick()
                 pm.btnClose.PerformClick()
-            End Sub, Dialogs.Enter("Shelf"), Dialogs.Ok())
+            End Sub, Dialogs.Enter("Shelf"), Dialogs.Ok(), Dialogs.Enter("Shelf"), Dialogs.Ok())
 
-        Assert.Equal({"You must complete ALL the inputs to proceed."}, d1.Messages)
-        Assert.Equal({"You must correctly fill-in all the inputs."}, d2.Messages)
+        Assert.Equal(Enumerable.Repeat("You must complete ALL the inputs to proceed.", 2), d1.Messages)
+        Assert.Equal(Enumerable.Repeat("You must correctly fill-in all the inputs.", 2), d2.Messages)
         Assert.Equal(before, blanks())
     End Sub
 End Class

@@ -63,8 +63,8 @@ Public Class GcodeTests
         Dim header = program.Substring(0, program.IndexOf("(finish: Face Pass"))
         For Each line In {"Name:  Gear", "Designer: R. Lathe", "GCode Comments: First article", "Workstation: Vertical Table",
                           "Name:Plate", "GCode Comments: Deburr edges", "Description: Standard", "Length: 100", "Height: 50", "Thickness: 10",
-                          " ------ ATC Tool Names ------", "T1  EM6", "T3  FM50",
-                          " ------ Toolpath Sequence ------", "1. finish  Face Pass", "2. rough  Face Pass"}
+                          "------ ATC Tool Names ------", "T1  EM6", "T3  FM50",
+                          "------ Toolpath Sequence ------", "1. finish  Face Pass", "2. rough  Face Pass"}
             Assert.Contains("( " & line & ")" & vbLf, header)
         Next
         Assert.EndsWith("(finish: Face Pass, tool FM50)" & vbLf & "T3 M06" & vbLf & "S2400 M03" & vbLf & "G90 G00 X0 Y0 Z5" & vbLf &

@@ -49,6 +49,9 @@ Public Class ToolPathTests
 
     <Fact>
     Public Sub CreateAndEditToolPath()
+        ' The template lists Depth twice.
+        Dim process As String = gPath.templateProcessPath() & "\Face Pass"
+        File.WriteAllText(process, File.ReadAllText(process).Replace("<VARIABLES>Tool~", "<VARIABLES>Tool~Depth~"))
         openPart("Vertical Table", PLATE)
         Dim main = Forms.frmConvCAM
         main.trvParts.SelectedNode = partNode("Vertical Table", "Plate")
@@ -120,12 +123,15 @@ Public Class ToolPathTests
         ' DR5 prefers station 01, which EM6 takes first.
         File.WriteAllText(gPath.Configs() & "\ToolsAll.txt", ReadFile(gPath.Configs(), "ToolsAll.txt").Replace("<DR5><ToolNo>04", "<DR5><ToolNo>01"))
         plateWithToolPaths("EM6", "FM50", "DR5")
-        Dim report = tsm.init("a__Face Pass~b__Face Pass~c__Face Pass")
+        ' A toolpath file without a VARIABLES block names no tool and stays as it is.
+        File.WriteAllText(tp.getFilePath(tp.ccamData, glbProjectName, glbWorkStationName, glbPartName, "d"), "<NAME>d</NAME>")
+        Dim report = tsm.init("a__Face Pass~b__Face Pass~c__Face Pass~d__Face Pass")
 
         Assert.StartsWith("01|01|EM6~02|02*|DR5~03|03|FM50~04~05~", tsm.finalToolTable)
         Assert.Contains("<ToolNo>01</ToolNo>", ccamData("a"))
         Assert.Contains("<ToolNo>03</ToolNo>", ccamData("b"))
         Assert.Contains("<ToolNo>02</ToolNo>", ccamData("c"))
+        Assert.Equal("<NAME>d</NAME>", ccamData("d"))
         Assert.Equal("------ ATC Tool Names ------" & vbLf & "T1  EM6" & vbLf & "T2*  DR5" & vbLf & "T3  FM50" & vbLf, report.Replace(vbCrLf, vbLf))
     End Sub
 
