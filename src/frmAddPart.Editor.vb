@@ -190,8 +190,8 @@ Partial Public Class frmAddPart
         Dim file As New fileManager
         ' A part file whose first character is "*" counts as incomplete, and so does an empty or
         ' missing one.
-        Dim tmp = file.fileRead(tp.getFilePath("PARTFILE", glbProjectName, glbWorkStationName, partName, ""))
-        If tmp = "" OrElse tmp.Substring(0, 1) = "*" Then
+        Dim partText = file.fileRead(tp.getFilePath("PARTFILE", glbProjectName, glbWorkStationName, partName, ""))
+        If partText = "" OrElse partText.Substring(0, 1) = "*" Then
             Return False
         Else
             Return True
@@ -245,7 +245,7 @@ Partial Public Class frmAddPart
     ''' <summary>
     ''' Runs on the Edit button. It opens the editor only when a part is selected.
     ''' </summary>
-    Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnEdit.Click
+    Private Sub btnEdit_Click(sender As Object, e As EventArgs) Handles btnEdit.Click
 
         If Not partNameCheck("edit") Then Exit Sub
         doNew("edit")
@@ -544,7 +544,7 @@ Partial Public Class frmAddPart
 #End Region
 
 #Region "AutoFill Blank info"
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles chkAutoFill.CheckedChanged
+    Private Sub chkAutoFill_CheckedChanged(sender As Object, e As EventArgs) Handles chkAutoFill.CheckedChanged
         setAutoFillColors()
     End Sub
     ''' <summary>
@@ -606,28 +606,28 @@ Partial Public Class frmAddPart
         ' An empty selection, or a record with fewer than two fields, leaves the form unchanged.
         If glbSelectedBlank = "" Then Exit Sub
 
-        Dim stuff As String()
-        stuff = glbSelectedBlank.Split(",")
+        Dim blankFields As String()
+        blankFields = glbSelectedBlank.Split(",")
 
-        If stuff.Count < 2 Then Exit Sub
+        If blankFields.Count < 2 Then Exit Sub
 
         ' A "-" field stands for an empty value, so it is turned into "" before it reaches a text
         ' box.
-        For i = 0 To UBound(stuff)
-            If stuff(i) = "-" Then stuff(i) = ""
+        For i = 0 To UBound(blankFields)
+            If blankFields(i) = "-" Then blankFields(i) = ""
 
         Next
 
         'go to the correct workstation and the correct tab
         ' load the correct blank
 
-        setTabsForBlanks(stuff(1))
+        setTabsForBlanks(blankFields(1))
 
         ' A BXS record on the vertical table fills the VBS side fields without asking for a panel.
         ' Every other record takes its alias from getWsAlias, so on the horizontal table a BXS
         ' record goes to the side tab that setTabsForBlanks selected.
         Dim alias_wsName As String = "VBS"
-        If stuff(1) <> "BXS" Or glbWorkStationName <> "Vertical Table" Then
+        If blankFields(1) <> "BXS" Or glbWorkStationName <> "Vertical Table" Then
             alias_wsName = getWsAlias(False)
         End If
         Select Case alias_wsName
@@ -635,57 +635,57 @@ Partial Public Class frmAddPart
 
             Case "VST"
                 tabVStock.SelectedTab = tabFlatStock
-                txtVertLength.Text = stuff(2)
-                txtVertWidth.Text = stuff(3)
-                txtVertThickness.Text = stuff(4)
+                txtVertLength.Text = blankFields(2)
+                txtVertWidth.Text = blankFields(3)
+                txtVertThickness.Text = blankFields(4)
             Case "VBF"
                 tabVStock.SelectedTab = tabBox
-                txtFrontLength.Text = stuff(2)
-                txtFrontHeight.Text = stuff(3)
-                txtFrontThickness.Text = stuff(4)
+                txtFrontLength.Text = blankFields(2)
+                txtFrontHeight.Text = blankFields(3)
+                txtFrontThickness.Text = blankFields(4)
             Case "VBB"
                 tabVStock.SelectedTab = tabBox
-                txtBackLength.Text = stuff(2)
-                txtBackHeight.Text = stuff(3)
-                txtBackThickness.Text = stuff(4)
+                txtBackLength.Text = blankFields(2)
+                txtBackHeight.Text = blankFields(3)
+                txtBackThickness.Text = blankFields(4)
             Case "VBS"
                 tabVStock.SelectedTab = tabBox
-                txtSideLength.Text = stuff(2)
-                txtSideFrontHeight.Text = stuff(3)
-                txtSideThickness.Text = stuff(4)
-                txtSideBackHeight.Text = stuff(6)
+                txtSideLength.Text = blankFields(2)
+                txtSideFrontHeight.Text = blankFields(3)
+                txtSideThickness.Text = blankFields(4)
+                txtSideBackHeight.Text = blankFields(6)
             Case "HST"
-                txtHorzLength.Text = stuff(2)
-                txtHorzWidth.Text = stuff(3)
-                txtHorzThickness.Text = stuff(4)
+                txtHorzLength.Text = blankFields(2)
+                txtHorzWidth.Text = blankFields(3)
+                txtHorzThickness.Text = blankFields(4)
             Case "HSI"
-                txtHsideLength.Text = stuff(2)
-                txtHFrontHeight.Text = stuff(3)
-                txtHsideThickness.Text = stuff(4)
-                txtHBackHeight.Text = stuff(6)
+                txtHsideLength.Text = blankFields(2)
+                txtHFrontHeight.Text = blankFields(3)
+                txtHsideThickness.Text = blankFields(4)
+                txtHBackHeight.Text = blankFields(6)
             Case "TRO"
-                txtRoundLength.Text = stuff(2)
-                txtRoundDiameter.Text = stuff(4)
-                txtRStartPos.Text = stuff(7)
-                txtRStartDia.Text = stuff(8)
-                txtREndPos.Text = stuff(9)
-                txtREndDia.Text = stuff(10)
+                txtRoundLength.Text = blankFields(2)
+                txtRoundDiameter.Text = blankFields(4)
+                txtRStartPos.Text = blankFields(7)
+                txtRStartDia.Text = blankFields(8)
+                txtREndPos.Text = blankFields(9)
+                txtREndDia.Text = blankFields(10)
                 ' Tapering is switched on only when the start position field is present. The other
                 ' taper fields are copied either way.
-                If stuff(7) <> "" Then
+                If blankFields(7) <> "" Then
                     chkRTapered.Checked = True
                 Else
                     chkRTapered.Checked = False
                 End If
             Case "TMS"
-                txtMultiSidedLength.Text = stuff(2)
-                txtMultiSideThickness.Text = stuff(4)
-                cmbSides.Text = stuff(5)
-                txtMstartPos.Text = stuff(7)
-                txtMStartDia.Text = stuff(8)
-                txtMEndPos.Text = stuff(9)
-                txtMEndDia.Text = stuff(10)
-                If stuff(7) <> "" Then
+                txtMultiSidedLength.Text = blankFields(2)
+                txtMultiSideThickness.Text = blankFields(4)
+                cmbSides.Text = blankFields(5)
+                txtMstartPos.Text = blankFields(7)
+                txtMStartDia.Text = blankFields(8)
+                txtMEndPos.Text = blankFields(9)
+                txtMEndDia.Text = blankFields(10)
+                If blankFields(7) <> "" Then
                     chkMTapered.Checked = True
                 Else
                     chkMTapered.Checked = False
@@ -693,9 +693,9 @@ Partial Public Class frmAddPart
 
 
             Case "TST"
-                txtRectLength.Text = stuff(2)
-                txtRectWidth.Text = stuff(3)
-                txtRectThickness.Text = stuff(4)
+                txtRectLength.Text = blankFields(2)
+                txtRectWidth.Text = blankFields(3)
+                txtRectThickness.Text = blankFields(4)
 
         End Select
 

@@ -72,12 +72,12 @@ Partial Public Class frmAddPart
         ' empty-field check below.
         Dim noData As String = "-"
 
-        Dim partName As String = InputBox("Enter the name of this blank.")
+        Dim blankName As String = InputBox("Enter the name of this blank.")
         ' Commas are replaced first so the name cannot add a field. For example, "Plate, A"
         ' becomes "Plate_ A". InputBox returns "" on Cancel, and the check below then exits
         ' without saving.
-        partName = partName.Replace(delimiter, "_")
-        If partName = "" Then Exit Sub
+        blankName = blankName.Replace(delimiter, "_")
+        If blankName = "" Then Exit Sub
         Dim wsAlias As String = getWsAlias(True)
 
         Dim s As New StringBuilder
@@ -89,7 +89,7 @@ Partial Public Class frmAddPart
         ' and order.
         Select Case wsAlias
             Case "VST"
-                s.Append(partName & delimiter)          'Part name
+                s.Append(blankName & delimiter)         'Blank name
                 s.Append("STD" & delimiter)             'is a "Standard" slice of stock.
                 s.Append(txtVertLength.Text & delimiter)    'Length
                 s.Append(txtVertWidth.Text & delimiter)     'Width
@@ -102,7 +102,7 @@ Partial Public Class frmAddPart
                 s.Append(noData)
 
             Case "VBF"
-                s.Append(partName & delimiter)          'Part name
+                s.Append(blankName & delimiter)         'Blank name
                 s.Append("STD" & delimiter)             'is a "Standard" slice of stock.
                 s.Append(txtFrontLength.Text & delimiter)    'Length
                 s.Append(txtFrontHeight.Text & delimiter)     'Height
@@ -115,7 +115,7 @@ Partial Public Class frmAddPart
                 s.Append(noData)
 
             Case "VBB"
-                s.Append(partName & delimiter)          'Part name
+                s.Append(blankName & delimiter)         'Blank name
                 s.Append("STD" & delimiter)             'is a "Standard" slice of stock.
                 s.Append(txtBackLength.Text & delimiter)    'Length
                 s.Append(txtBackHeight.Text & delimiter)     'Height
@@ -128,7 +128,7 @@ Partial Public Class frmAddPart
                 s.Append(noData)
 
             Case "VBS"
-                s.Append(partName & delimiter)          'Part name
+                s.Append(blankName & delimiter)         'Blank name
                 s.Append("BXS" & delimiter)             'is a "Box Side" slice of stock.
                 s.Append(txtSideLength.Text & delimiter)    'A == Length
                 s.Append(txtSideFrontHeight.Text & delimiter)     'B == Front-left corner height
@@ -141,7 +141,7 @@ Partial Public Class frmAddPart
                 s.Append(noData)
 
             Case "HST"
-                s.Append(partName & delimiter)          'Part name
+                s.Append(blankName & delimiter)         'Blank name
                 s.Append("STD" & delimiter)             'is a "Standard" slice of stock.
                 s.Append(txtHorzLength.Text & delimiter)    'Length
                 s.Append(txtHorzWidth.Text & delimiter)     'Width
@@ -154,7 +154,7 @@ Partial Public Class frmAddPart
                 s.Append(noData)
 
             Case "HSI"
-                s.Append(partName & delimiter)          'Part name
+                s.Append(blankName & delimiter)         'Blank name
                 s.Append("BXS" & delimiter)             'is a "Box Side" slice of stock.
                 s.Append(txtHsideLength.Text & delimiter)    'Length
                 s.Append(txtHFrontHeight.Text & delimiter)     'Front corners height
@@ -167,7 +167,7 @@ Partial Public Class frmAddPart
                 s.Append(noData)
 
             Case "TST"
-                s.Append(partName & delimiter)          'Part name
+                s.Append(blankName & delimiter)         'Blank name
                 s.Append("STD" & delimiter)             'is a "Standard" slice of stock.
                 s.Append(txtRectLength.Text & delimiter)    'Length
                 s.Append(txtRectWidth.Text & delimiter)     'Width
@@ -180,7 +180,7 @@ Partial Public Class frmAddPart
                 s.Append(noData)
 
             Case "TRO"
-                s.Append(partName & delimiter)              'Part name
+                s.Append(blankName & delimiter)             'Blank name
                 s.Append("ROU" & delimiter)                 'is a Round.
                 s.Append(txtRoundLength.Text & delimiter)   'Length of sliced round. - Not required form end-users
 
@@ -210,7 +210,7 @@ Partial Public Class frmAddPart
                 End If
 
             Case "TMS"
-                s.Append(partName & delimiter)              'partName
+                s.Append(blankName & delimiter)             'Blank name
                 s.Append("MLT" & delimiter)                 'is multisided
                 s.Append(txtMultiSidedLength.Text & delimiter)   'Length of sliced Multisided. - Not required form end-users
                 s.Append(noData & delimiter)                'Leave this column empty

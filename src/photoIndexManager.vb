@@ -35,49 +35,49 @@ Public Class PhotoIndexManager
         'create new xml utilities
         Dim xtls As New myXmlUtils()
         'read photos folder, create list
-        Dim txts = getPhotoList()
+        Dim photoList = getPhotoList()
         'no photos? then clean up the index
-        If txts = "" Then
+        If photoList = "" Then
             writeIndexFile("")
             Return ""
         End If
         'split list into array
-        Dim r = txts.Split(","c)
+        Dim photos = photoList.Split(","c)
         'read the index file
-        Dim k = readIndexFile()
+        Dim index = readIndexFile()
         'create the extract and Add
         Dim newIndex As New System.Text.StringBuilder
         Dim ext As String
-        For i = 0 To r.Length - 1
+        For i = 0 To photos.Length - 1
             'extract the flags from the index
-            ext = xtls.extract(k, r(i))
+            ext = xtls.extract(index, photos(i))
             'add them to the New index
-            newIndex.AppendLine(xtls.add(ext, r(i)))
+            newIndex.AppendLine(xtls.add(ext, photos(i)))
         Next
         ' The index is rebuilt only from files now present, so entries for deleted photos are
         ' dropped while existing photos keep their flags.
-        k = newIndex.ToString
+        index = newIndex.ToString
         'set the variable for readout
-        writeIndexFile(k)
-        Return k
+        writeIndexFile(index)
+        Return index
     End Function
 
     Private Function getPhotoList() As String
         Dim fmx As New fileManager
         Dim ls = fmx.getTextFileList(getFolderPath)
         If ls = "" Then Return ""
-        Dim tmps = ls.Split(","c)
-        Dim op(tmps.Length - 1) As String
-        Dim tmp As String = ""
+        Dim files = ls.Split(","c)
+        Dim op(files.Length - 1) As String
+        Dim fileName As String = ""
         Dim ind As Integer = 0
-        For i = 0 To tmps.Length - 1
-            tmp = fmx.fileNameOnly(tmps(i))
+        For i = 0 To files.Length - 1
+            fileName = fmx.fileNameOnly(files(i))
             'check that it's not index.txt (which is always present)
             'if it's not index.txt, add it to the list
-            If tmp.ToLower <> "index.txt" Then
+            If fileName.ToLower <> "index.txt" Then
                 ' Must normalise exactly as makeTag does, so "my photo.jpg" becomes "MYPHOTO.JPG"
                 ' in both places and extract finds the same entry.
-                op(ind) = tmp.ToUpper.Replace(" ", "")
+                op(ind) = fileName.ToUpper.Replace(" ", "")
                 ind = ind + 1
             End If
         Next
@@ -101,9 +101,9 @@ Public Class PhotoIndexManager
     'use this to replace an existing flag set with a new one
     Public Sub replaceFlags(ByVal flags As String, ByVal fileName As String)
         Dim xtls As New myXmlUtils
-        Dim k = readIndexFile()
-        k = xtls.replace(k, flags, Me.makeTag(fileName))
-        writeIndexFile(k)
+        Dim index = readIndexFile()
+        index = xtls.replace(index, flags, Me.makeTag(fileName))
+        writeIndexFile(index)
     End Sub
 
     'formats the title to be used as the tag
@@ -136,20 +136,20 @@ Public Class PhotoIndexManager
             Return ""
         End If
         'split the list of photos
-        Dim tmps = photoList.Split(","c)
+        Dim photos = photoList.Split(","c)
         Dim tag As String = ""
         Dim ind2 As Integer = 0
         Dim flags As String = ""
         Dim xtls As New myXmlUtils
-        For i = 0 To tmps.Length - 1
+        For i = 0 To photos.Length - 1
             'convert the file name into the tag
-            tag = makeTag(tmps(i))
+            tag = makeTag(photos(i))
             'get flags
             flags = xtls.extract(ind, tag)
             'add to the list if necessary
-            If addOK(tmps(i), workStationName, flags) = True Then
+            If addOK(photos(i), workStationName, flags) = True Then
                 If op.Length > 0 Then op.Append(",")
-                op.Append(tmps(i))
+                op.Append(photos(i))
             End If
         Next
         Return op.ToString

@@ -53,13 +53,13 @@ Public Class VbScriptUtils
     '  This routine displays an error message.
     '--------------------------------------------------------------------------------
 
-    Private Sub showResponseMessage(ByVal scriptName As String)
+    Private Sub showResponseMessage(ByVal parmsFileName As String)
 
         '------- Replace file name at end of path with "message.txt".
         Dim temp() As String
         ' The message file sits beside the parameter file, e.g. "C:\job\parms.txt" gives
         ' "C:\job\message.txt"; an empty name gives just "message.txt".
-        temp = scriptName.Split("\"c)
+        temp = parmsFileName.Split("\"c)
         temp(temp.Length - 1) = "message.txt"
         Dim mesFileName As String = Join(temp, "\")
 
