@@ -6,7 +6,6 @@ Public Class GcodeHeader
 
     Public Function makeGCodeReport(ByVal sequence As String) As String
 
-        Dim rpt As New Text.StringBuilder()
         Dim rptLines(3) As String
 
         ' Empty delimiters leave the header lines as they are, because cleanLine only adds a
@@ -126,7 +125,7 @@ Public Class GcodeHeader
         If s.Length < (maxLen + 3) Then Return startDelim & s & endDelim & vbNewLine
 
         ' Trailing spaces are dropped so that the last item is the last word.
-        Dim sT() As String = s.TrimEnd(CType(" ", Char)).Split(CType(" ", Char))
+        Dim sT() As String = s.TrimEnd(" "c).Split(" "c)
         Dim st2 As String = ""
         Dim rpt As New Text.StringBuilder
         Dim splitSinceLast As Boolean = False

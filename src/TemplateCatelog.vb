@@ -25,7 +25,7 @@ Public Class TemplateCatelog
         ' that line.
         Dim f As String = xmlU.extract(fm.fileRead(gPath.catFilePath), "CATALOG")
         f = f.Replace(vbCrLf, "#")
-        Dim fLines() As String = f.Split(CType("#", Char))
+        Dim fLines() As String = f.Split("#"c)
         ' Each catalog line adds at most one subcategory, so the line count is an upper bound on
         ' the slots needed.
         ReDim subCategoryLists(fLines.Count - 1)
@@ -57,7 +57,7 @@ Public Class TemplateCatelog
         If s.Length < 2 Then Exit Sub
         ' Each line needs at least three "|" fields: workstation, subcategory and title. Fewer
         ' fields make t(2) throw.
-        Dim t() As String = s.Split(CType("|", Char))
+        Dim t() As String = s.Split("|"c)
         mWorkstation = t(0)
         mSubCategory = t(1)
         mTitle = t(2)
@@ -74,10 +74,9 @@ Public Class TemplateCatelog
     Private Function processFileExists(ByVal templateName) As Boolean
         'Check if the process exists that corresponds to a template.
         Dim cp As New convCamPaths()
-        Dim tp As String = templateName
         ' A template is listed only if a file with its exact title exists under the Processes
         ' folder.
-        Dim pth As String = cp.addSlash(cp.templatePath) & "Processes\" & tp
+        Dim pth As String = cp.addSlash(cp.templatePath) & "Processes\" & templateName
         Dim fs As New fileManager()
         Return fs.filePresent(pth)
     End Function
@@ -107,8 +106,8 @@ Public Class TemplateCatelog
         ReDim Preserve subCategoryLists(mSubCount - 1)
         Array.Sort(subCategoryLists)
         For i As Integer = 0 To mSubCount - 1
-            Dim t() As String = subCategoryLists(i).Split(CType("~", Char))
-            Dim u() As String = t(1).Split(CType(",", Char))
+            Dim t() As String = subCategoryLists(i).Split("~"c)
+            Dim u() As String = t(1).Split(","c)
             Array.Sort(u)
             subCategoryLists(i) = t(0) & "~" & Join(u, ",")
         Next

@@ -40,7 +40,6 @@ Public Class ToolManager
         End Set
     End Property
     Public Function init(ByVal tpList As String, Optional ByVal openForm As Boolean = False) As String
-        Dim workstationName As String = stateVars.getVar("", 0)
         mAutoStations = 0
         ' Any value other than "No" counts as having a changer. An empty ATCStations leaves zero
         ' automatic stations, so every station is reported as manual.
@@ -229,7 +228,6 @@ Public Class ToolManager
     End Function
     Private Function getToolNo(ByVal toolID As String, ByVal toolTag As String, ByVal ccamData As String)
         Dim xu As New myXmlUtils
-        Dim fm As New fileManager
         'for use with parsing only
         'to not use, pass toolTag = "ToolNo"
         Dim tNo As String = xu.extract(ccamData, toolTag)
@@ -241,11 +239,10 @@ Public Class ToolManager
         Return limitToolNo(tNo)
     End Function
     Private Function limitToolNo(ByVal toolNo As String) As String
-        Dim tNo As String = toolNo
         ' These are string comparisons, not numeric ones. Values outside the accepted range fall
         ' back to "01".
-        If tNo >= "1" AndAlso tNo <= "9" Then Return "0" & toolNo
-        If tNo >= "01" AndAlso tNo <= mMaxToolStations.ToString Then Return toolNo
+        If toolNo >= "1" AndAlso toolNo <= "9" Then Return "0" & toolNo
+        If toolNo >= "01" AndAlso toolNo <= mMaxToolStations.ToString Then Return toolNo
         Return "01"
     End Function
     Private Function twoDigits(ByVal i As Integer) As String
@@ -485,7 +482,6 @@ Public Class ToolManager
     Public Sub setUsingDefault(ByVal valu As String, ByVal toolID As String)
         Dim tID As String = makeToolNameTagText(toolID)
         Dim dft As String = getDefaultToolNum(tID)
-        Dim xu As New myXmlUtils
         ' ToolsAll is rewritten only when the chosen number differs from the default. The last
         ' assignment is always saved.
         If dft <> valu Then

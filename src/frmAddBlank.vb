@@ -87,11 +87,8 @@ Public Class frmAddBlank
         ' Make the Blank dbLine
         Dim sDBline As String = makeDBline()
 
-        ' Drop the confirmation to proceed.
-        Dim s As String = CStr(blankCheck(sDBline))
-
         ' blankCheck has already shown its message; returning False leaves the file untouched.
-        If Not CBool(s) Then
+        If Not blankCheck(sDBline) Then
             Return False
         Else
             updateBlanksDatabase(sDBline, mIDX)
@@ -102,7 +99,7 @@ Public Class frmAddBlank
     ' *******************************************************************************
     Private Function blankCheck(ByVal s As String) As Boolean
         ' Check given string 's' for elements that are empty strings.
-        Dim sDB() As String = s.Split(CChar(","))
+        Dim sDB() As String = s.Split(","c)
 
         ' A dash is not empty, so the placeholders written by makeDBline pass and only a shown
         ' field left blank fails. With no type selected, makeDBline returns "", which splits into
@@ -332,7 +329,7 @@ Public Class frmAddBlank
         clearAll()
 
         ' Get the name and type from the Blank line data.
-        Dim Blank() As String = glbAddBlank.Split(CChar(","))
+        Dim Blank() As String = glbAddBlank.Split(","c)
         ' Field 1 selects the case. The MLT and ROU cases read up to Blank(10), so those lines
         ' need all 11 fields. An unknown type leaves the form cleared.
         Dim type As String = Blank(1)

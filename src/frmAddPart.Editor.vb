@@ -413,7 +413,6 @@ Partial Public Class frmAddPart
 
 
         Dim filename As String = ""
-        Dim xml As New myXmlUtils
         Select Case glbWorkStationName
             Case "Vertical Table"
                 Select Case tabVStock.SelectedTab.Text

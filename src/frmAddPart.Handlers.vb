@@ -400,7 +400,7 @@ Partial Public Class frmAddPart
         clearForm()
     End Sub
 
-    Private Function getCheckedWorkstation()
+    Private Function getCheckedWorkstation() As String
         'Choose the appropriate glbWorkstationName based on the radioButton that has been chosen.
 
         If radTur.Checked Then glbWorkStationName = "Turning Center"

@@ -136,7 +136,7 @@ Partial Public Class frmAddPart
         xml.AppendLine(xu.add(txtPartname.Text, "PartName"))
         xml.AppendLine(xu.add(txtDescription.Text, "PartDescription"))
         xml.AppendLine(xu.add(txtNotes.Text, "PartNotes"))
-        xml.AppendLine(xu.add(CStr(getCheckedWorkstation()), "WorkStation"))
+        xml.AppendLine(xu.add(getCheckedWorkstation(), "WorkStation"))
 
         ' Defaults are applied before the spindle boxes are read, so the saved park values are
         ' whatever setSpindleDefaults leaves in them.
@@ -145,7 +145,6 @@ Partial Public Class frmAddPart
         xml.AppendLine(xu.add(txtSpindleParkY.Text, "SpindleParkY"))
 
         Dim firstCheck As Boolean = chkAutoFill.Checked
-        Dim template As String
 
         Select Case glbWorkStationName
             Case "Vertical Table"
@@ -248,9 +247,8 @@ Partial Public Class frmAddPart
 
         End Select
 
-        template = xml.ToString()
         ' The result may carry a leading "*" that marks the part as incomplete.
-        partToXML = partIsComplete(template)
+        partToXML = partIsComplete(xml.ToString())
 
     End Function
 
@@ -264,7 +262,6 @@ Partial Public Class frmAddPart
 
         Dim xml As New System.Text.StringBuilder
         Dim xu As New myXmlUtils
-        Dim partName As String = xu.extract(partXML, "PartName")
         Dim partVal As String
         Dim keysToCheck As String()
 
@@ -423,7 +420,7 @@ Partial Public Class frmAddPart
                         txtMultiSideThickness.Text = xu.extract(partXML, "Thickness")
                         cmbSides.Text = xu.extract(partXML, "Sides")
                         ' A missing side count shows as 4.
-                        If cmbSides.Text = "" Then cmbSides.Text = CStr(4)
+                        If cmbSides.Text = "" Then cmbSides.Text = "4"
 
                         If xu.extract(partXML, "Tapered") = "TRUE" Then
                             chkMTapered.Checked = True

@@ -64,9 +64,9 @@ Public Class frmAddProject
 
         lblProjectName.Text = mProjObj.name
         txtProjectName.Text = mProjObj.name
-        txtDesigner.Text = (mProjObj.designer)
-        txtDescription.Text = (mProjObj.description)
-        txtNotes.Text = (mProjObj.notes)
+        txtDesigner.Text = mProjObj.designer
+        txtDescription.Text = mProjObj.description
+        txtNotes.Text = mProjObj.notes
 
         chkVerticalVice.Checked = mProjObj.verticalVise
         chkTurningCenter.Checked = mProjObj.turningCenter
@@ -123,12 +123,12 @@ Public Class frmAddProject
         ' The name comes from lblProjectNameDisp, not the text box. saveProject and renameProject
         ' set that label before calling here.
         mProjObj.name = lblProjectNameDisp.Text
-        mProjObj.description = (txtDescription.Text)
-        mProjObj.designer = (txtDesigner.Text)
-        mProjObj.notes = (txtNotes.Text)
-        mProjObj.verticalVise = (chkVerticalVice.Checked)
-        mProjObj.turningCenter = (chkTurningCenter.Checked)
-        mProjObj.threeAxisTable = (chkThreeAxisTable.Checked)
+        mProjObj.description = txtDescription.Text
+        mProjObj.designer = txtDesigner.Text
+        mProjObj.notes = txtNotes.Text
+        mProjObj.verticalVise = chkVerticalVice.Checked
+        mProjObj.turningCenter = chkTurningCenter.Checked
+        mProjObj.threeAxisTable = chkThreeAxisTable.Checked
     End Sub
 
 

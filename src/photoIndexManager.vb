@@ -138,7 +138,6 @@ Public Class PhotoIndexManager
         'split the list of photos
         Dim photos = photoList.Split(","c)
         Dim tag As String = ""
-        Dim ind2 As Integer = 0
         Dim flags As String = ""
         Dim xtls As New myXmlUtils
         For i = 0 To photos.Length - 1

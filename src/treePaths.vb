@@ -385,10 +385,10 @@ Public Class treePaths
         Dim t As String = f.fileRead(getFilePath("CCAMDATA", projectName, workstation, partName, toolPathName))
         If t = "" Then Return ""
 
-        Dim pb(System.Linq.Enumerable.Count(buf) - 1) As String
+        Dim pb(buf.Length - 1) As String
         Dim sb As String = ""
-        For i As Integer = 0 To System.Linq.Enumerable.Count(buf) - 1
-            pb(i) = buf(i).ToString
+        For i As Integer = 0 To buf.Length - 1
+            pb(i) = buf(i)
             ' The tag lookup drops spaces, while the first field keeps the name as written.
             sb = m.extract(s, buf(i).Replace(" ", ""))
             pb(i) = pb(i) & "~" & m.extract(sb, "TITLE")
