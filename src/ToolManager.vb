@@ -76,8 +76,8 @@ Public Class ToolManager
     End Function
     Private Function makeInitTable(ByVal tpList As String) As String
         'tool table is dimensioned 0 to 19
-        Dim ToolLines(19) As String
-        For ndx As Integer = 0 To 19 Step 1
+        Dim ToolLines(mMaxToolStations - 1) As String
+        For ndx As Integer = 0 To mMaxToolStations - 1 Step 1
             ToolLines(ndx) = twoDigits(ndx + 1) ' tool line always starts with the ID
         Next
 
